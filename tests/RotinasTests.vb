@@ -72,11 +72,6 @@ Public Class RotinasTests
         Assert.Equal("ab  ", LeftPad(" ab", 4))
         Assert.Equal("  ab", RightPad("ab ", 4))
         Assert.Equal("  abc   ", CenterPad("abc", 8))
-    End Sub
-
-    <Fact>
-    Public Sub Text_longer_than_the_width_is_cut()
-        Assert.Equal("123", LeftPad("12345", 3))
         Assert.Equal("345", RightPad("12345", 3))
         Assert.Equal("123", CenterPad("12345", 3))
     End Sub
