@@ -18,6 +18,7 @@ Public Class RotinasTests
     Public Sub CVTextoData_reads_each_text_form_and_blank_as_today()
         Assert.Equal(#2026-12-16#, CVTextoData("16-12-2026"))
         Assert.Equal(#2026-12-16#, CVTextoData("20261216 10:00"))
+        Assert.Equal(#2026-12-16#, CVTextoData("20261216"))
         Assert.Equal(Today, CVTextoData("  "))
     End Sub
 
