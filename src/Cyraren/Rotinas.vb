@@ -34,7 +34,8 @@ Public Module Rotinas
         If Len(Trim(sData)) = 0 Then
             sData = Today.ToString("yyyy-MM-dd")
         End If
-        ' Text of eight characters, or longer than ten, with no hyphen is read as yyyyMMdd followed by anything.
+        ' Text of eight characters, or longer than ten, with no hyphen is read as yyyyMMdd followed
+        ' by anything.
         If (sData.Length = 8 Or sData.Length > 10) And sData.IndexOf("-") < 0 Then
             CVTextoData = DateSerial(Val(sData.Substring(0, 4)), Val(sData.Substring(4, 2)), Val(sData.Substring(6, 2)))
 
