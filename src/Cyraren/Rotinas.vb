@@ -13,19 +13,13 @@ Public Module Rotinas
 
     Function CVHoraTextoSQL(ByVal dt As Date) As String
 
-        Dim sData As String
-
         ' HH is the 24-hour clock, and seconds are dropped.
-        sData = "'" & dt.ToString("HH:mm") & "'"
-        Return sData
+        Return "'" & dt.ToString("HH:mm") & "'"
 
     End Function
     Public Function CVHoraTexto(ByVal dt As Date) As String
 
-        Dim sData As String
-
-        sData = dt.ToString("HH:mm")
-        Return sData
+        Return dt.ToString("HH:mm")
 
     End Function
     Function CVTextoData(ByVal sData As String) As Date
@@ -62,10 +56,7 @@ Public Module Rotinas
     End Function
     Function CVDataTextoSQL(ByVal dt As Date) As String
 
-        Dim sData As String
-
-        sData = "'" & dt.ToString("yyyy-MM-dd") & "'"
-        Return sData
+        Return "'" & dt.ToString("yyyy-MM-dd") & "'"
 
     End Function
     Function ValSQL(ByVal sNumero As String) As Decimal
@@ -128,13 +119,10 @@ Public Module Rotinas
     End Function
     Function CVReverteSQL(ByRef Campo As String) As String
 
-        Dim rCampo As String
-
         ' Campo is ByRef, so the caller's variable also gets its apostrophes back. The result is
         ' wrapped in double quotes.
         Campo = Campo.Replace("´", "'")
-        rCampo = """" & Campo & """"
-        Return rCampo
+        Return """" & Campo & """"
     End Function
 
 
@@ -191,22 +179,14 @@ Public Module Rotinas
     'Alinhamento à Esquerda
     Public Function LeftPad(ByVal ImpCampo As String, ByVal Espacos As Integer) As String
 
-        Dim varTmp As String
-
         ' Text longer than Espacos keeps its leftmost characters.
-        varTmp = Left(Trim(ImpCampo) & Space(Espacos), Espacos)
-
-        LeftPad = varTmp
+        LeftPad = Left(Trim(ImpCampo) & Space(Espacos), Espacos)
     End Function
     'Alinhamento à Direita
     Public Function RightPad(ByVal ImpCampo As String, ByVal Espacos As Integer) As String
 
-        Dim varTmp As String
-
         ' Text longer than Espacos keeps its rightmost characters: "12345" in 3 gives "345".
-        varTmp = Right(Space(Espacos) & Trim(ImpCampo), Espacos)
-
-        RightPad = varTmp
+        RightPad = Right(Space(Espacos) & Trim(ImpCampo), Espacos)
     End Function
     'Centrar o Campo
     Public Function CenterPad(ByVal ImpCampo As String, ByVal Espacos As Integer) As String
@@ -302,7 +282,6 @@ Public Module Rotinas
         Dim pos As Short
         Dim PosFinal As Short
         Dim ret As String = ""
-        Dim res As String
 
         Try
 
@@ -331,8 +310,7 @@ Public Module Rotinas
             ret = ""
         End Try
 
-        res = ret
-        Return res
+        Return ret
 
     End Function
     'Ler na string de ligação os dados: Servidor, Base de Dados, nome user e password
@@ -503,7 +481,6 @@ Public Module Rotinas
 
         Dim Aux As Decimal
         Dim Aux1 As Decimal
-        Dim ret As Decimal
 
 
         'Verifica o número de casas decimais
@@ -513,8 +490,7 @@ Public Module Rotinas
             Aux1 = Aux1 + 1
         End If
 
-        ret = Aux1 / (10 ^ nDec)
-        ArredSQL = ret
+        ArredSQL = Aux1 / (10 ^ nDec)
     End Function
 
 End Module
