@@ -286,15 +286,15 @@ Public Module Rotinas
         Try
 
             ret = ""
-            pos = InStr(1, UCase(sconn), UCase("DATABASE="))
+            pos = InStr(1, UCase(sconn), "DATABASE=")
             If pos > 0 Then 'Se existe 
-                PosFinal = InStr(pos + Len(UCase("DATABASE=")), sconn, ";")
+                PosFinal = InStr(pos + Len("DATABASE="), sconn, ";")
                 If PosFinal > 0 Then
                     ' The key is written back in upper case. Everything from the following ";"
                     ' onward is kept unchanged.
-                    ret = Mid(sconn, 1, pos - 1) & "DATABASE=" & sdataBase & "" & Mid(sconn, PosFinal)
+                    ret = Mid(sconn, 1, pos - 1) & "DATABASE=" & sdataBase & Mid(sconn, PosFinal)
                 Else
-                    ret = Mid(sconn, 1, pos - 1) & "DATABASE=" & sdataBase & ""
+                    ret = Mid(sconn, 1, pos - 1) & "DATABASE=" & sdataBase
                 End If
             Else
                 ret = Trim(sconn)
@@ -303,7 +303,7 @@ Public Module Rotinas
                 If Mid(ret, Len(ret), 1) <> ";" Then
                     ret = ret & ";"
                 End If
-                ret = ret & "DATABASE=" & sdataBase & ""
+                ret = ret & "DATABASE=" & sdataBase
             End If
 
         Catch ex As Exception
@@ -318,56 +318,54 @@ Public Module Rotinas
 
         Dim Pos1 As Short
         Dim Pos2 As Short
-        Dim sconnLocal As String
 
         User = ""
         Servidor = ""
         BaseDados = ""
         Pwd = ""
 
-        sconnLocal = sconn
         Try
-            Pos1 = InStr(1, UCase(sconnLocal), UCase("SERVER="))
+            Pos1 = InStr(1, UCase(sconn), "SERVER=")
             If Pos1 > 0 Then
-                Pos2 = InStr(CInt(Pos1), sconnLocal, ";")
+                Pos2 = InStr(Pos1, sconn, ";")
                 If Pos2 > 0 Then
                     ' The offsets 7, 4 and 9 are the lengths of "SERVER=", "UID="/"PWD=" and
                     ' "DATABASE=". A value ends at the first ";" after its key, or at the end of
                     ' the string. Keys that are not found stay empty, and the result is still
                     ' True.
-                    Servidor = Mid(sconnLocal, Pos1 + 7, (Pos2 - Pos1) - 7)
+                    Servidor = Mid(sconn, Pos1 + 7, (Pos2 - Pos1) - 7)
                 Else
-                    Servidor = Mid(sconnLocal, Pos1 + 7)
+                    Servidor = Mid(sconn, Pos1 + 7)
                 End If
             End If
 
-            Pos1 = InStr(1, UCase(sconnLocal), UCase("UID="))
+            Pos1 = InStr(1, UCase(sconn), "UID=")
             If Pos1 > 0 Then
-                Pos2 = InStr(CInt(Pos1), sconnLocal, ";")
+                Pos2 = InStr(Pos1, sconn, ";")
                 If Pos2 > 0 Then
-                    User = Mid(sconnLocal, Pos1 + 4, (Pos2 - Pos1) - 4)
+                    User = Mid(sconn, Pos1 + 4, (Pos2 - Pos1) - 4)
                 Else
-                    User = Mid(sconnLocal, Pos1 + 4)
+                    User = Mid(sconn, Pos1 + 4)
                 End If
             End If
 
-            Pos1 = InStr(1, UCase(sconnLocal), UCase("PWD="))
+            Pos1 = InStr(1, UCase(sconn), "PWD=")
             If Pos1 > 0 Then
-                Pos2 = InStr(CInt(Pos1), sconnLocal, ";")
+                Pos2 = InStr(Pos1, sconn, ";")
                 If Pos2 > 0 Then
-                    Pwd = Mid(sconnLocal, Pos1 + 4, (Pos2 - Pos1) - 4)
+                    Pwd = Mid(sconn, Pos1 + 4, (Pos2 - Pos1) - 4)
                 Else
-                    Pwd = Mid(sconnLocal, Pos1 + 4)
+                    Pwd = Mid(sconn, Pos1 + 4)
                 End If
             End If
 
-            Pos1 = InStr(1, UCase(sconnLocal), UCase("DATABASE="))
+            Pos1 = InStr(1, UCase(sconn), "DATABASE=")
             If Pos1 > 0 Then
-                Pos2 = InStr(CInt(Pos1), sconnLocal, ";")
+                Pos2 = InStr(Pos1, sconn, ";")
                 If Pos2 > 0 Then
-                    BaseDados = Mid(sconnLocal, Pos1 + 9, (Pos2 - Pos1) - 9)
+                    BaseDados = Mid(sconn, Pos1 + 9, (Pos2 - Pos1) - 9)
                 Else
-                    BaseDados = Mid(sconnLocal, Pos1 + 9)
+                    BaseDados = Mid(sconn, Pos1 + 9)
                 End If
             End If
 
@@ -386,24 +384,21 @@ Public Module Rotinas
         Dim Pos1 As Short
         Dim Pos2 As Short
         Dim KeyLen As Integer
-        Dim sConnLocal As String
-
-        sConnLocal = sConnStr
 
         KeyLen = Key.Length + 1
         KeyValue = ""
         Key = Key & "="
         Try
-            Pos1 = InStr(1, sConnLocal.ToUpper(), Key.ToUpper())
+            Pos1 = InStr(1, sConnStr.ToUpper(), Key.ToUpper())
             If Pos1 > 0 Then
-                Pos2 = InStr(CInt(Pos1), sConnLocal, ";")
+                Pos2 = InStr(Pos1, sConnStr, ";")
                 If Pos2 > 0 Then
                     ' KeyLen counts the key plus "=". For "User ID=sa;", Pos1 is 1, Pos2 is 11 and
                     ' KeyLen is 8, so Mid starts at 9 for 2 characters and gives "sa". True means
                     ' the key was found, even when its value is empty.
-                    KeyValue = Mid(sConnLocal, Pos1 + KeyLen, (Pos2 - Pos1) - KeyLen)
+                    KeyValue = Mid(sConnStr, Pos1 + KeyLen, (Pos2 - Pos1) - KeyLen)
                 Else
-                    KeyValue = Mid(sConnLocal, Pos1 + KeyLen)
+                    KeyValue = Mid(sConnStr, Pos1 + KeyLen)
                 End If
 
                 GetKeyConnection = True
