@@ -285,7 +285,6 @@ Public Module Rotinas
 
         Try
 
-            ret = ""
             pos = InStr(1, UCase(sconn), "DATABASE=")
             If pos > 0 Then 'Se existe 
                 PosFinal = InStr(pos + Len("DATABASE="), sconn, ";")
